@@ -1,0 +1,43 @@
+Imports VB = Microsoft.VisualBasic
+Imports TAMIO
+Imports System.Globalization.CultureInfo
+
+Partial Public Class PESTANInput1
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    ''' <summary>
+    ''' Fields are set only after InitializeComponent, so any handler raised while the controls are
+    ''' built sees projOrg and mdiForm as Nothing.
+    ''' </summary>
+    Public Sub New(ByVal porg As ProjectOrg, ByVal mdi As MIDImainAPP)
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        projOrg = porg
+        mdiForm = mdi
+
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' disposing is False on the finalizer path, where other managed objects may already be
+        ' finalized, so components is disposed only on an explicit Dispose.
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        ' Called on both paths so the base form always runs its own cleanup.
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+
+#End Region
+
+End Class
