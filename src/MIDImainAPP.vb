@@ -627,6 +627,10 @@ Public Class MIDImainAPP
         newProjct()
     End Sub
 
+    Private Sub MenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        projNEW("PESTAN")
+    End Sub
+
     Private Sub MenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         saveProject()
     End Sub

@@ -18,6 +18,9 @@ Partial Public Class PESTANInput1
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        ' Mono binds a control only when its BindingContext changes, which the panels added to the
+        ' form after the first one never see; a fresh context binds them all.
+        Me.BindingContext = New BindingContext()
         projOrg = porg
         mdiForm = mdi
 

@@ -1,0 +1,4 @@
+Module PESTAN_Model
+    Sub Main()
+    End Sub
+End Module
