@@ -123,6 +123,22 @@ Public Class MIDImainAPP
     End Sub
 #End Region
 
+#Region "Menu State"
+    ' While an MDI child is maximized, Mono shows copies of the menu items made when the child was
+    ' maximized. Each drop-down takes its items' Enabled state from the items themselves.
+    Private Sub TopMenu_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Popup, MenuItem2.Popup, MenuItem9.Popup, MenuItem27.Popup
+        Dim shown As MenuItem = sender
+        Dim item As MenuItem
+        For Each item In MainMenu1.MenuItems
+            If item.Text = shown.Text And Not item Is shown Then
+                For i As Integer = 0 To item.MenuItems.Count - 1
+                    shown.MenuItems(i).Enabled = item.MenuItems(i).Enabled
+                Next
+            End If
+        Next
+    End Sub
+#End Region
+
 #Region "Form Closing"
 
     Private Sub MIDImainAPP_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

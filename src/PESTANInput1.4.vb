@@ -96,8 +96,8 @@ Partial Public Class PESTANInput1
 
     Sub pestanSTART()
         ' The model is started without a working directory of its own, so it inherits this one and
-        ' runs in ModelOut.
-        ChDir(Application.StartupPath + "\ModelOut")
+        ' runs in ModelOUT.
+        ChDir(Application.StartupPath + "\ModelOUT")
         Dim p As New Process
 
         p.EnableRaisingEvents = True

@@ -59,6 +59,7 @@ Public Class frmOutputFile
 
     Public Sub showFiles(ByVal path As String)
         TextBox1.Text = System.IO.File.ReadAllText(path)
+        TextBox1.Select(0, 0)
         Me.Text = "File Output: " & path.Substring(path.LastIndexOf("\") + 1)
     End Sub
 

@@ -35,7 +35,37 @@ Public MustInherit Class GuiTest
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The captions of the modal windows answered so far, in order.</summary>
+    Protected Shown As New List(Of String)
+    Private answers As New Queue(Of Action(Of Form))
+    Private answered As Form
+    Private WithEvents watcher As New Timer With {.Interval = 50}
+
+    ''' <summary>Answers the next modal window (a dialog or a message box) with the action.</summary>
+    Protected Sub WhenShown(ByVal answer As Action(Of Form))
+        answers.Enqueue(answer)
+        watcher.Start()
+    End Sub
+
+    ''' <summary>Answers the next modal window by closing it with that result.</summary>
+    Protected Sub WhenShown(ByVal result As DialogResult)
+        WhenShown(Sub(f As Form) f.DialogResult = result)
+    End Sub
+
+    Private Sub watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watcher.Tick
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            If f.Modal And f IsNot answered And answers.Count > 0 Then
+                answered = f
+                Shown.Add(f.Text)
+                answers.Dequeue()(f)
+                Exit For
+            End If
+        Next
+        If answers.Count = 0 Then watcher.Stop()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        watcher.Dispose()
         If main IsNot Nothing Then
             For Each child As Form In main.MdiChildren
                 child.Dispose()
