@@ -142,6 +142,9 @@ Public Class MIDImainAPP
 #Region "Form Closing"
 
     Private Sub MIDImainAPP_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Mono raises Closing again from the Application.Exit that closeproject calls; by then the
+        ' exit is decided.
+        If closeFlag = True Then Exit Sub
         saveDIR()
         closeFlag = True
         ' The close is always cancelled here. closeproject then decides whether to exit: it calls
@@ -290,6 +293,8 @@ Public Class MIDImainAPP
                 SaveFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
                 SaveFileDialog1.DefaultExt = "pst"
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+                    ' The dialog gives "/" separators here, and the name is split on "\".
+                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\")
                     projectType = "PESTAN"
 
                     'create project directory
@@ -406,6 +411,8 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Filter = "Creates Project Folder\Project File|z.pst"
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+                    ' The dialog gives "/" separators here, and the name is split on "\".
+                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\")
                     Dim strPath As String
                     strPath = SaveFileDialog1.FileName
                     strPath = strPath.Remove(SaveFileDialog1.FileName.LastIndexOf("."), SaveFileDialog1.FileName.Length - SaveFileDialog1.FileName.LastIndexOf("."))
@@ -545,6 +552,8 @@ Public Class MIDImainAPP
 
         OpenFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
+            ' The dialog gives "/" separators here, and the name is split on "\".
+            OpenFileDialog1.FileName = OpenFileDialog1.FileName.Replace("/", "\")
 
             projName = OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.LastIndexOf("\") + 1, OpenFileDialog1.FileName.LastIndexOf(".") - OpenFileDialog1.FileName.LastIndexOf("\") - 1)
             projDir = OpenFileDialog1.FileName.Substring(0, OpenFileDialog1.FileName.LastIndexOf("\") + 1)
@@ -716,7 +725,7 @@ Public Class MIDImainAPP
                 ' Deleting a row while enumerating the Rows collection is allowed only because
                 ' Exit Sub follows at once. Continuing the loop after Delete could fail.
                 row.Delete()
-                mainTR.Nodes.Remove(mainTR.SelectedNode)
+                mainTR.SelectedNode.Remove()
                 Exit Sub
             End If
         Next
@@ -770,9 +779,10 @@ Public Class MIDImainAPP
             If (row.Item(1) = PrjName) And (row.Item(2) = projOrg.retrievePath(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)) Then
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
                 row.Delete()
-                mainTR.Nodes.Remove(mainTR.SelectedNode)
-                ' This commits the removal at once. The Delete handler leaves it to saveDIR.
+                ' This commits the removal at once, before the node goes and the selection that
+                ' follows reads the rows. The Delete handler leaves it to saveDIR.
                 XmlSchemaProj11.AcceptChanges()
+                mainTR.SelectedNode.Remove()
                 Exit Sub
             End If
         Next

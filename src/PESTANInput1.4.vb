@@ -369,8 +369,9 @@ Partial Public Class PESTANInput1
         Dim tout As Double
         Dim rate As Double
 
-        tout = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
-        rate = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)
+        ' The grid shows Rate (kg/ha) first and Start Time (day) second.
+        tout = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)
+        rate = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
         For Each waste In XMLSchemaPestanINIT.Tables(2).Rows
             If (waste.Item(0) = tout) And (waste.Item(1) = rate) Then
                 waste.Delete()
@@ -434,6 +435,10 @@ Partial Public Class PESTANInput1
 
     Private Sub CB_PES_Name_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB_PES_Name.SelectedIndexChanged
         Me.BindingContext(XmlSchema_refData1, "ref_Pesticide").Position = CB_PES_Name.SelectedIndex
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        mdiForm.saveProject()
     End Sub
 
     Public Sub closeProj()

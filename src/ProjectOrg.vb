@@ -59,6 +59,9 @@ Public Class ProjectOrg
         Dim rr As DataRow
         vleachCT = 0
         pestanCT = 0
+        ' The folders are listed anew from the rows, as the tree is; the default project that New
+        ' installs would otherwise be listed twice.
+        pathTree.Nodes(0).Nodes.Clear()
         For Each rr In ds1.Tables(0).Rows
             ' Only PESTAN rows are listed. Each MainTREE child and the pathTree child at the same
             ' index come from one row, which retrievePath relies on.

@@ -26,11 +26,25 @@ Public MustInherit Class GuiTest
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Selects the listed project of that name and opens it as the Open menu item does.</summary>
-    Protected Sub OpenListed(ByVal name As String)
+    ''' <summary>Raises a control's event as a user's click does, through its protected On method.</summary>
+    Protected Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
+        Application.DoEvents()
+    End Sub
+
+    Protected Sub ClickLink(ByVal link As LinkLabel)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+    End Sub
+
+    Protected Sub SelectListed(ByVal name As String)
         For Each node As TreeNode In main.mainTR.Nodes(0).Nodes
             If node.Text = name Then main.mainTR.SelectedNode = node
         Next
+    End Sub
+
+    ''' <summary>Selects the listed project of that name and opens it as the Open menu item does.</summary>
+    Protected Sub OpenListed(ByVal name As String)
+        SelectListed(name)
         main.MenuItem13.PerformClick()
         Application.DoEvents()
     End Sub
@@ -49,7 +63,20 @@ Public MustInherit Class GuiTest
 
     ''' <summary>Answers the next modal window by closing it with that result.</summary>
     Protected Sub WhenShown(ByVal result As DialogResult)
-        WhenShown(Sub(f As Form) f.DialogResult = result)
+        WhenShown(Sub(f As Form)
+                      For Each button As Button In f.Controls.OfType(Of Button)()
+                          If button.Text = result.ToString() Then button.PerformClick()
+                      Next
+                      If f.Visible Then f.DialogResult = result
+                  End Sub)
+    End Sub
+
+    ''' <summary>Answers the next file dialog by typing that name and pressing Open or Save.</summary>
+    Protected Sub WhenFileDialog(ByVal fileName As String)
+        WhenShown(Sub(f As Form)
+                      f.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = fileName
+                      f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open" Or b.Text.Replace("&", "") = "Save").PerformClick()
+                  End Sub)
     End Sub
 
     Private Sub watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watcher.Tick

@@ -1,0 +1,151 @@
+Public Class ProjectTests
+    Inherits GuiTest
+
+    Private Function Listed() As String()
+        Return main.mainTR.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+    End Function
+
+    <Fact()> Public Sub NewProjectStartsBlankOrAsACopy()
+        StartMain()
+        WhenShown(Sub(f As Form)
+                      CType(f, NewProject).TextBox1.Text = "Blank1"
+                      f.DialogResult = DialogResult.OK
+                  End Sub)
+        main.MenuItem3.PerformClick()
+        Assert.Equal("New PESTAN Project", main.pstForm.editTitle.Text)
+        Assert.True(File.Exists(Root & "Projects/Blank1/Blank1.pst"))
+        WhenShown(DialogResult.No)
+        main.MenuItem17.PerformClick()
+
+        WhenShown(Sub(f As Form)
+                      Dim dialog As NewProject = f
+                      dialog.TextBox1.Text = "Copy1"
+                      dialog.RadioButton2.Checked = True
+                      dialog.ComboBox1.SelectedIndex = 0
+                      f.DialogResult = DialogResult.OK
+                  End Sub)
+        main.MenuItem10.PerformClick()
+        Assert.Equal("PESTAN Example: Atrazine in a Sandy Loam", main.pstForm.editTitle.Text)
+        Assert.Equal({"Pestan", "Blank1", "Copy1"}, Listed())
+    End Sub
+
+    <Fact()> Public Sub NewProjectFolderMakesTheFolderAndItsProject()
+        StartMain()
+        WhenFileDialog(Root & "Projects/Folder1.pst")
+        main.MenuItem15.PerformClick()
+        Assert.True(File.Exists(Root & "Projects/Folder1/Folder1.pst"))
+        Assert.Equal("Folder1", main.projOrg.actName)
+        Assert.Equal({"Pestan", "Folder1"}, Listed())
+    End Sub
+
+    <Fact()> Public Sub OpeningAProjectFileListsItOnce()
+        StartMain()
+        Directory.CreateDirectory(Root & "Projects/Other")
+        File.Copy(Root & "Projects/Pestan/Pestan.pst", Root & "Projects/Other/Other.pst")
+        WhenFileDialog(Root & "Projects/Other/Other.pst")
+        main.MenuItem21.PerformClick()
+        Assert.Equal("Other", main.projOrg.actName)
+        WhenShown(DialogResult.No)
+        main.MenuItem17.PerformClick()
+        WhenFileDialog(Root & "Projects/Other/Other.pst")
+        main.MenuItem21.PerformClick()
+        Assert.Equal("PESTAN", main.projectType)
+        Assert.Equal({"Pestan", "Other"}, Listed())
+    End Sub
+
+    <Fact()> Public Sub AListedProjectWhoseFolderIsGoneIsNotOpened()
+        StartMain()
+        Directory.Delete(Root & "Projects/Pestan", True)
+        SelectListed("Pestan")
+        WhenShown(DialogResult.OK)
+        Raise(main.mainTR, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal({"Error"}, Shown.ToArray())
+        Assert.Equal("None", main.projectType)
+    End Sub
+
+    <Fact()> Public Sub SaveAndTheFormsSaveButtonWriteTheParameters()
+        StartMain()
+        OpenListed("Pestan")
+        main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Saved once"
+        main.MenuItem6.PerformClick()
+        Assert.Contains("Saved once", File.ReadAllText(Root & "Projects/Pestan/Pestan.pst"))
+        main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Saved twice"
+        main.pstForm.Button1.PerformClick()
+        Assert.Contains("Saved twice", File.ReadAllText(Root & "Projects/Pestan/Pestan.pst"))
+    End Sub
+
+    <Fact()> Public Sub SaveAsOpensTheCopyInItsOwnFolder()
+        StartMain()
+        OpenListed("Pestan")
+        main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Copied"
+        WhenFileDialog(Root & "Projects/SavedAs.pst")
+        main.MenuItem7.PerformClick()
+        Assert.Equal("SavedAs", main.projOrg.actName)
+        Assert.Equal("Copied", main.pstForm.editTitle.Text)
+        Assert.Equal({"Pestan", "SavedAs"}, Listed())
+    End Sub
+
+    <Fact()> Public Sub CloseAsksWhetherToSave()
+        StartMain()
+        OpenListed("Pestan")
+        main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Changed"
+        WhenShown(DialogResult.Cancel)
+        main.MenuItem17.PerformClick()
+        Assert.Equal("PESTAN", main.projectType)
+        WhenShown(DialogResult.No)
+        main.MenuItem17.PerformClick()
+        Assert.Equal("None", main.projectType)
+        Assert.DoesNotContain("Changed", File.ReadAllText(Root & "Projects/Pestan/Pestan.pst"))
+
+        OpenListed("Pestan")
+        main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Changed"
+        WhenShown(DialogResult.OK)
+        main.MenuItem17.PerformClick()
+        Assert.Equal("None", main.projectType)
+        Assert.Contains("Changed", File.ReadAllText(Root & "Projects/Pestan/Pestan.pst"))
+        Assert.Equal({"Close Project", "Close Project", "Close Project"}, Shown.ToArray())
+    End Sub
+
+    <Fact()> Public Sub RemoveKeepsTheFiles()
+        StartMain()
+        SelectListed("Pestan")
+        WhenShown(DialogResult.Yes)
+        main.MenuItem20.PerformClick()
+        Assert.Empty(Listed())
+        Assert.True(File.Exists(Root & "Projects/Pestan/Pestan.pst"))
+    End Sub
+
+    <Fact()> Public Sub DeleteRemovesTheFiles()
+        StartMain()
+        SelectListed("Pestan")
+        WhenShown(DialogResult.Yes)
+        main.MenuItem16.PerformClick()
+        Assert.Empty(Listed())
+        Assert.False(Directory.Exists(Root & "Projects/Pestan"))
+    End Sub
+
+    <Fact()> Public Sub ExitSavesTheProjectList()
+        StartMain()
+        WhenShown(Sub(f As Form)
+                      CType(f, NewProject).TextBox1.Text = "Kept"
+                      f.DialogResult = DialogResult.OK
+                  End Sub)
+        main.MenuItem3.PerformClick()
+        WhenShown(DialogResult.No)
+        main.MenuItem18.PerformClick()
+        main.Dispose()
+        StartMain()
+        Assert.Equal({"Pestan", "Kept"}, Listed())
+    End Sub
+
+    <Fact()> Public Sub AboutAndExploreWithoutASelection()
+        StartMain()
+        main.MenuItem14.PerformClick()
+        Assert.Contains("FrmAbout", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name))
+        Application.OpenForms("FrmAbout").Close()
+        WhenShown(DialogResult.OK)
+        main.Button1.PerformClick()
+        Assert.Equal({"PESTAN"}, Shown.ToArray())
+    End Sub
+
+End Class
