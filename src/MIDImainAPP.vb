@@ -807,7 +807,7 @@ Public Class MIDImainAPP
 
             Dim pr As New Process
             pr.EnableRaisingEvents = False
-            Process.Start(Application.StartupPath + "\SystemFiles\GUI_EXCEL.EXE", path)
+            Process.Start(Application.StartupPath + "\SystemFiles\GUI_EXCEL.EXE", """" & path & """")
         Catch
             MsgBox("Error: Unable to create Excel Application", 0, "Error")
         End Try
@@ -823,7 +823,7 @@ Public Class MIDImainAPP
         Else
             path = Application.StartupPath + "\Projects"
         End If
-        Process.Start("IEXPLORE.EXE", path)
+        Process.Start("IEXPLORE.EXE", """" & path.TrimEnd("\"c) & """")
 
     End Sub
 
@@ -858,7 +858,7 @@ Public Class MIDImainAPP
             MsgBox("Please Select a Project", 0, "PESTAN")
         Else
             Dim strPath As String = Label8.Text
-            Process.Start("IEXPLORE.EXE", strPath)
+            Process.Start("IEXPLORE.EXE", """" & strPath.TrimEnd("\"c) & """")
         End If
     End Sub
 #End Region

@@ -49,6 +49,27 @@ Public MustInherit Class GuiTest
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Runs the action with the outside program at that path replaced by a script that
+    ''' records the argument it is started with, and returns that argument with "/" separators.</summary>
+    Protected Function ArgumentGiven(ByVal program As String, ByVal action As Action) As String
+        Dim record As String = program & ".arg"
+        File.Move(program, program & ".kept")
+        Try
+            File.WriteAllText(program, "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & record & "'" & vbLf)
+            Process.Start("chmod", "+x " & program).WaitForExit()
+            File.Delete(record)
+            action()
+            For waited As Integer = 0 To 100
+                If File.Exists(record) AndAlso New FileInfo(record).Length > 0 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Return File.ReadAllText(record).Replace("\", "/")
+        Finally
+            File.Delete(program)
+            File.Move(program & ".kept", program)
+        End Try
+    End Function
+
     ''' <summary>The captions of the modal windows answered so far, in order.</summary>
     Protected Shown As New List(Of String)
     Private answers As New Queue(Of Action(Of Form))

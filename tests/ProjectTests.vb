@@ -138,6 +138,16 @@ Public Class ProjectTests
         Assert.Equal({"Pestan", "Kept"}, Listed())
     End Sub
 
+    <Fact()> Public Sub ExploreGivesTheProjectFolder()
+        StartMain()
+        SelectListed("Pestan")
+        Dim explorer As String = Root & "HostStandIns/IEXPLORE.EXE"
+        Assert.Equal(Root & "Projects/Pestan", ArgumentGiven(explorer, AddressOf main.Button1.PerformClick))
+        Assert.Equal(Root & "Projects", ArgumentGiven(explorer, AddressOf main.MenuItem26.PerformClick))
+        OpenListed("Pestan")
+        Assert.Equal(Root & "Projects/Pestan", ArgumentGiven(explorer, AddressOf main.MenuItem26.PerformClick))
+    End Sub
+
     <Fact()> Public Sub AboutAndExploreWithoutASelection()
         StartMain()
         main.MenuItem14.PerformClick()

@@ -46,6 +46,16 @@ Public Class RunTests
         Assert.Empty(main.MdiChildren.Where(Function(f) f.Visible And f.Name <> "PESTANInput1"))
     End Sub
 
+    <Fact()> Public Sub TheSpreadsheetItemGetsTheSelectedDataFile()
+        File.WriteAllText(ProjectFile("Pestan_SOILCON.DAT"), "0  3.5")
+        StartMain()
+        OpenListed("Pestan")
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(1).Nodes(0)
+        main.FileListBox1.SelectedItem = "Pestan_SOILCON.DAT"
+        Assert.True(main.MenuItem25.Enabled)
+        Assert.Equal(ProjectFile("Pestan_SOILCON.DAT"), ArgumentGiven(Root & "SystemFiles/GUI_EXCEL.EXE", AddressOf main.MenuItem25.PerformClick))
+    End Sub
+
     <Fact()> Public Sub TheGraphsLoadTheThreeResultFiles()
         StartMain()
         OpenListed("Pestan")
