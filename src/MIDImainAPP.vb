@@ -293,8 +293,9 @@ Public Class MIDImainAPP
                 SaveFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
                 SaveFileDialog1.DefaultExt = "pst"
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                    ' The dialog gives "/" separators here, and the name is split on "\".
-                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\")
+                    ' The dialog gives "/" separators here, and the name is split on "\". The
+                    ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
                     projectType = "PESTAN"
 
                     'create project directory
@@ -411,8 +412,9 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Filter = "Creates Project Folder\Project File|z.pst"
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                    ' The dialog gives "/" separators here, and the name is split on "\".
-                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\")
+                    ' The dialog gives "/" separators here, and the name is split on "\". The
+                    ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+                    SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
                     Dim strPath As String
                     strPath = SaveFileDialog1.FileName
                     strPath = strPath.Remove(SaveFileDialog1.FileName.LastIndexOf("."), SaveFileDialog1.FileName.Length - SaveFileDialog1.FileName.LastIndexOf("."))
@@ -552,8 +554,9 @@ Public Class MIDImainAPP
 
         OpenFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            ' The dialog gives "/" separators here, and the name is split on "\".
-            OpenFileDialog1.FileName = OpenFileDialog1.FileName.Replace("/", "\")
+            ' The dialog gives "/" separators here, and the name is split on "\". The
+            ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+            OpenFileDialog1.FileName = OpenFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
 
             projName = OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.LastIndexOf("\") + 1, OpenFileDialog1.FileName.LastIndexOf(".") - OpenFileDialog1.FileName.LastIndexOf("\") - 1)
             projDir = OpenFileDialog1.FileName.Substring(0, OpenFileDialog1.FileName.LastIndexOf("\") + 1)

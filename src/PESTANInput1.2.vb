@@ -21,6 +21,7 @@ Partial Public Class PESTANInput1
         ' Mono binds a control only when its BindingContext changes, which the panels added to the
         ' form after the first one never see; a fresh context binds them all.
         Me.BindingContext = New BindingContext()
+        AddHandler XMLSchemaPestanINIT.PESTAN.ColumnChanged, AddressOf showModelValue
         projOrg = porg
         mdiForm = mdi
 

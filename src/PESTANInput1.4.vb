@@ -9,6 +9,10 @@ Partial Public Class PESTANInput1
         cancelFlag = False
         readXMLdata(projOrg.actRetrievePath, XMLSchemaPestanINIT)
         readXMLdata(Application.StartupPath + "\SystemFiles\RefData.ref", XmlSchema_refData1)
+        ' Mono leaves the bound combo boxes unselected when their tables fill; .NET selects the
+        ' current row, as here.
+        CB_PES_Name.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_Pesticide).Position
+        ComboBox1.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_SoilType).Position
         XMLSchemaPestanINIT.Tables(1).DefaultView.Sort = "TOutValue"
         mdiForm.MenuItem8.Enabled = True
         mdiForm.MenuItem21.Enabled = False
@@ -435,6 +439,16 @@ Partial Public Class PESTANInput1
 
     Private Sub CB_PES_Name_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB_PES_Name.SelectedIndexChanged
         Me.BindingContext(XmlSchema_refData1, "ref_Pesticide").Position = CB_PES_Name.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' Shows a value that the code sets in the model row in the box bound to it, as .NET's
+    ''' CurrencyManager does by itself and Mono's does not.
+    ''' </summary>
+    Sub showModelValue(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+        For Each modelValue As Binding In Me.BindingContext(XMLSchemaPestanINIT, "PESTAN").Bindings
+            If modelValue.BindingMemberInfo.BindingField = e.Column.ColumnName Then modelValue.ReadValue()
+        Next
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -12,13 +12,18 @@ Public Class EditTests
         form.CB_PES_Name.SelectedIndex = 1
         ClickLink(form.LinkPesToModel)
         Assert.Equal(New Object() {"Aldicarb", 6000.0, 30.0}, New Object() {Model()("Pesticide"), Model()("WaterSolubility"), Model()("KOC")})
-        form.ComboBox1.SelectedIndex = 0
+        ' The soil shown first is copied as it stands, without being chosen.
         ClickLink(form.LinkSoiltoModel)
         Assert.Equal(New Object() {"Sand", 1.6, 0.395, 63.36, 0.002}, New Object() {Model()("SoilType"), Model()("BulkDensity"), Model()("Porosity"), Model()("SatHydraCond"), Model()("FOC")})
-        ' With automatic calculation on, Kd follows Koc x foc as they are typed.
-        form.editFOC.Text = "0.002"
-        form.editKOC.Text = "30"
-        Assert.Equal("0.06", form.editSorptionConstant.Text)
+        ' The boxes show the copied values, and automatic calculation gives Kd = Koc x foc from them.
+        Assert.Equal(New String() {"Aldicarb", "30", "Sand", "0.002", "0.06"}, New String() {form.TextBox2.Text, form.editKOC.Text, form.TextBox3.Text, form.editFOC.Text, form.editSorptionConstant.Text})
+        ' A later change to the row shows in its own box and leaves the calculated Kd as it is.
+        WhenShown(Sub(f As Form)
+                      CType(f, AddNew).TextBox1.Text = "7"
+                      f.DialogResult = DialogResult.OK
+                  End Sub)
+        ClickLink(form.Linkadd)
+        Assert.Equal(New String() {"4", "0.06"}, New String() {form.editnumOutTimeInterval.Text, form.editSorptionConstant.Text})
     End Sub
 
     <Fact()> Public Sub OutputTimesSkipTextAndRepeatsAndKeepTheirCount()
@@ -67,11 +72,13 @@ Public Class EditTests
         StartMain()
         OpenListed("Pestan")
         Dim form As PESTANInput1 = main.pstForm
-        form.editNumAppWaste.Text = "10"
+        For time As Integer = 1 To 9
+            AddWaste(time.ToString(), "1")
+        Next
         WhenShown(DialogResult.OK)
         ClickLink(form.LinkLabel2)
-        Assert.Equal(1, Shown.Count)
-        Assert.Equal(1, form.XMLSchemaPestanINIT.PESTAN_Waste.Rows.Count)
+        Assert.Equal(10, Shown.Count)
+        Assert.Equal(10, form.XMLSchemaPestanINIT.PESTAN_Waste.Rows.Count)
 
         form.XMLSchemaPestanINIT.PESTAN_Waste.Clear()
         Model()("NumAppWaste") = 0

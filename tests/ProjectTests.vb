@@ -47,9 +47,9 @@ Public Class ProjectTests
         Assert.Equal("Other", main.projOrg.actName)
         WhenShown(DialogResult.No)
         main.MenuItem17.PerformClick()
-        WhenFileDialog(Root & "Projects/Other/Other.pst")
+        WhenFileDialog(Root & "Projects/Pestan/Pestan.pst")
         main.MenuItem21.PerformClick()
-        Assert.Equal("PESTAN", main.projectType)
+        Assert.Equal("Pestan", main.projOrg.actName)
         Assert.Equal({"Pestan", "Other"}, Listed())
     End Sub
 
