@@ -728,6 +728,9 @@ Public Class MIDImainAPP
                 ' Deleting a row while enumerating the Rows collection is allowed only because
                 ' Exit Sub follows at once. Continuing the loop after Delete could fail.
                 row.Delete()
+                ' As in Remove, the deletion is committed before the selection that follows reads
+                ' the rows.
+                XmlSchemaProj11.AcceptChanges()
                 mainTR.SelectedNode.Remove()
                 Exit Sub
             End If
@@ -783,7 +786,7 @@ Public Class MIDImainAPP
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
                 row.Delete()
                 ' This commits the removal at once, before the node goes and the selection that
-                ' follows reads the rows. The Delete handler leaves it to saveDIR.
+                ' follows reads the rows.
                 XmlSchemaProj11.AcceptChanges()
                 mainTR.SelectedNode.Remove()
                 Exit Sub

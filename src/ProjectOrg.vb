@@ -134,7 +134,8 @@ Public Class ProjectOrg
     End Function
 
     Public Sub del(ByVal rootIDX As Integer, ByVal itemIDX As Integer)
-        pathTree.Nodes.Remove(pathTree.Nodes.Item(rootIDX).Nodes.Item(itemIDX))
+        ' Mono's Nodes.Remove leaves alone a node that is not in that collection itself.
+        pathTree.Nodes.Item(rootIDX).Nodes.Item(itemIDX).Remove()
     End Sub
 
     Public Sub addProject(ByVal filename As String, ByVal projname As String, ByVal type As String)

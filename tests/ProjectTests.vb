@@ -106,22 +106,32 @@ Public Class ProjectTests
         Assert.Equal({"Close Project", "Close Project", "Close Project"}, Shown.ToArray())
     End Sub
 
-    <Fact()> Public Sub RemoveKeepsTheFiles()
+    <Fact()> Public Sub RemoveKeepsTheFilesAndDeleteRemovesThem()
         StartMain()
+        For Each name As String In {"Other", "Third"}
+            Dim made As String = name
+            WhenShown(Sub(f As Form)
+                          CType(f, NewProject).TextBox1.Text = made
+                          f.DialogResult = DialogResult.OK
+                      End Sub)
+            main.MenuItem3.PerformClick()
+            WhenShown(DialogResult.No)
+            main.MenuItem17.PerformClick()
+        Next
         SelectListed("Pestan")
         WhenShown(DialogResult.Yes)
         main.MenuItem20.PerformClick()
-        Assert.Empty(Listed())
+        Assert.Equal({"Other", "Third"}, Listed())
         Assert.True(File.Exists(Root & "Projects/Pestan/Pestan.pst"))
-    End Sub
-
-    <Fact()> Public Sub DeleteRemovesTheFiles()
-        StartMain()
-        SelectListed("Pestan")
+        ' The selection then moves on to Third. The second answer closes the error box, should
+        ' the list and its folders disagree.
+        SelectListed("Other")
         WhenShown(DialogResult.Yes)
+        WhenShown(DialogResult.OK)
         main.MenuItem16.PerformClick()
-        Assert.Empty(Listed())
-        Assert.False(Directory.Exists(Root & "Projects/Pestan"))
+        Assert.Equal({"Third"}, Listed())
+        Assert.False(Directory.Exists(Root & "Projects/Other"))
+        Assert.Equal({"Remove Project", "Project Delete"}, Shown.Skip(4).ToArray())
     End Sub
 
     <Fact()> Public Sub ExitSavesTheProjectList()
