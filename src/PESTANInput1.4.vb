@@ -9,10 +9,11 @@ Partial Public Class PESTANInput1
         cancelFlag = False
         readXMLdata(projOrg.actRetrievePath, XMLSchemaPestanINIT)
         readXMLdata(Application.StartupPath + "\SystemFiles\RefData.ref", XmlSchema_refData1)
-        ' Mono leaves the bound combo boxes unselected when their tables fill; .NET selects the
-        ' current row, as here.
+        ' Mono leaves the bound combo boxes unselected and the waste grid without rows when their
+        ' tables fill; .NET selects the current row and shows the rows, as here.
         CB_PES_Name.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_Pesticide).Position
         ComboBox1.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_SoilType).Position
+        CType(Me.BindingContext(XMLSchemaPestanINIT.PESTAN_Waste), CurrencyManager).Refresh()
         XMLSchemaPestanINIT.Tables(1).DefaultView.Sort = "TOutValue"
         mdiForm.MenuItem8.Enabled = True
         mdiForm.MenuItem21.Enabled = False

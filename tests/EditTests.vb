@@ -57,6 +57,8 @@ Public Class EditTests
         OpenListed("Pestan")
         Dim form As PESTANInput1 = main.pstForm
         Dim waste As DataTable = form.XMLSchemaPestanINIT.PESTAN_Waste
+        ' A click on the grid enters it at the row read from the file.
+        form.DataGrid1.Focus()
         AddWaste("10", "1.5")
         AddWaste("20", "3")
         AddWaste("10", "1.5")
