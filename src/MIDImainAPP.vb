@@ -294,7 +294,8 @@ Public Class MIDImainAPP
                 SaveFileDialog1.DefaultExt = "pst"
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     ' The dialog gives "/" separators here, and the name is split on "\". The
-                    ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+                    ' program's own folder keeps the form of Application.StartupPath, as in the
+                    ' listed folders.
                     SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
                     projectType = "PESTAN"
 
@@ -413,7 +414,8 @@ Public Class MIDImainAPP
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     ' The dialog gives "/" separators here, and the name is split on "\". The
-                    ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+                    ' program's own folder keeps the form of Application.StartupPath, as in the
+                    ' listed folders.
                     SaveFileDialog1.FileName = SaveFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
                     Dim strPath As String
                     strPath = SaveFileDialog1.FileName
@@ -555,7 +557,8 @@ Public Class MIDImainAPP
         OpenFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             ' The dialog gives "/" separators here, and the name is split on "\". The
-            ' program's own folder keeps the form of Application.StartupPath, as in the listed folders.
+            ' program's own folder keeps the form of Application.StartupPath, as in the
+            ' listed folders.
             OpenFileDialog1.FileName = OpenFileDialog1.FileName.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
 
             projName = OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.LastIndexOf("\") + 1, OpenFileDialog1.FileName.LastIndexOf(".") - OpenFileDialog1.FileName.LastIndexOf("\") - 1)
