@@ -410,7 +410,9 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Title = "Save As ..."
                 SaveFileDialog1.InitialDirectory = Application.StartupPath + "\Projects"
                 SaveFileDialog1.DefaultExt = "pst"
-                SaveFileDialog1.Filter = "Creates Project Folder\Project File|z.pst"
+                ' Mono's dialog appends the filter's pattern to a name typed without extension, where
+                ' Windows appends DefaultExt; with no pattern, as in projNEW, it appends DefaultExt.
+                SaveFileDialog1.Filter = "Creates Project Folder\Project File|"
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     ' The dialog gives "/" separators here, and the name is split on "\". The

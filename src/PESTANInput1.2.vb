@@ -22,6 +22,11 @@ Partial Public Class PESTANInput1
         ' form after the first one never see; a fresh context binds them all.
         Me.BindingContext = New BindingContext()
         AddHandler XMLSchemaPestanINIT.PESTAN.ColumnChanged, AddressOf showModelValue
+        ' Mono draws and answers only the part of a link's text that lies where it would stand
+        ' with its offset for the alignment taken twice; top-left text has no offset.
+        For Each link As LinkLabel In New LinkLabel() {Linkadd, LinkDelete, LinkLabel1, LinkLabel2, LinkPesToModel, LinkSoiltoModel}
+            link.TextAlign = ContentAlignment.TopLeft
+        Next
         projOrg = porg
         mdiForm = mdi
 

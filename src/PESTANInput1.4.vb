@@ -7,13 +7,19 @@ Partial Public Class PESTANInput1
     Private Sub PESTANInput1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         saveflag = False
         cancelFlag = False
+        ' Mono's DataGrid fails while rows arrive in, or the current last row leaves, a bound grid,
+        ' and then never moves its current row again; the waste grid is unbound while they change.
+        DataGrid1.DataSource = Nothing
         readXMLdata(projOrg.actRetrievePath, XMLSchemaPestanINIT)
+        DataGrid1.DataSource = XMLSchemaPestanINIT.PESTAN_Waste
         readXMLdata(Application.StartupPath + "\SystemFiles\RefData.ref", XmlSchema_refData1)
-        ' Mono leaves the bound combo boxes unselected and the waste grid without rows when their
-        ' tables fill; .NET selects the current row and shows the rows, as here.
+        ' Mono leaves the bound combo boxes unselected when their tables fill; .NET selects the
+        ' current row, as here.
         CB_PES_Name.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_Pesticide).Position
         ComboBox1.SelectedIndex = Me.BindingContext(XmlSchema_refData1.ref_SoilType).Position
-        CType(Me.BindingContext(XMLSchemaPestanINIT.PESTAN_Waste), CurrencyManager).Refresh()
+        ' Mono's DataGrid throws when its current row moves before it has a window, which the
+        ' hidden soil grid never gets by itself; choosing a soil moves it.
+        Dim soilGridWindow As IntPtr = DataGrid8.Handle
         XMLSchemaPestanINIT.Tables(1).DefaultView.Sort = "TOutValue"
         mdiForm.MenuItem8.Enabled = True
         mdiForm.MenuItem21.Enabled = False
@@ -377,14 +383,16 @@ Partial Public Class PESTANInput1
         ' The grid shows Rate (kg/ha) first and Start Time (day) second.
         tout = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)
         rate = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
+        DataGrid1.DataSource = Nothing
         For Each waste In XMLSchemaPestanINIT.Tables(2).Rows
             If (waste.Item(0) = tout) And (waste.Item(1) = rate) Then
                 waste.Delete()
                 XMLSchemaPestanINIT.Tables(0).Rows(0).Item("NumAppWaste") = XMLSchemaPestanINIT.Tables(0).Rows(0).Item("NumAppWaste") - 1
-                Exit Sub
+                Exit For
             End If
         Next
         XMLSchemaPestanINIT.Tables(2).AcceptChanges()
+        DataGrid1.DataSource = XMLSchemaPestanINIT.PESTAN_Waste
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
@@ -411,11 +419,13 @@ Partial Public Class PESTANInput1
                 End If
 
             Next
+            DataGrid1.DataSource = Nothing
             XMLSchemaPestanINIT.Tables(2).Rows.Add(newval)
             ' NumAppWaste must equal the row count of table 2, because the input file writes that
             ' count followed by the rows.
             XMLSchemaPestanINIT.Tables(0).Rows(0).Item("NumAppWaste") = XMLSchemaPestanINIT.Tables(0).Rows(0).Item("NumAppWaste") + 1
             XMLSchemaPestanINIT.Tables(2).AcceptChanges()
+            DataGrid1.DataSource = XMLSchemaPestanINIT.PESTAN_Waste
 
         End If
     End Sub

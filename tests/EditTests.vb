@@ -17,13 +17,19 @@ Public Class EditTests
         Assert.Equal(New Object() {"Sand", 1.6, 0.395, 63.36, 0.002}, New Object() {Model()("SoilType"), Model()("BulkDensity"), Model()("Porosity"), Model()("SatHydraCond"), Model()("FOC")})
         ' The boxes show the copied values, and automatic calculation gives Kd = Koc x foc from them.
         Assert.Equal(New String() {"Aldicarb", "30", "Sand", "0.002", "0.06"}, New String() {form.TextBox2.Text, form.editKOC.Text, form.TextBox3.Text, form.editFOC.Text, form.editSorptionConstant.Text})
+        ' A soil chosen in the list shows its own values and copies them.
+        form.ComboBox1.SelectedIndex = 3
+        Assert.Equal("2.59", form.editRefMeanStat.Text)
+        ClickLink(form.LinkSoiltoModel)
+        Assert.Equal(New Object() {"Silt loam", 1.36, 0.485, 2.59, 0.01}, New Object() {Model()("SoilType"), Model()("BulkDensity"), Model()("Porosity"), Model()("SatHydraCond"), Model()("FOC")})
+        Assert.Equal("0.3", form.editSorptionConstant.Text)
         ' A later change to the row shows in its own box and leaves the calculated Kd as it is.
         WhenShown(Sub(f As Form)
                       CType(f, AddNew).TextBox1.Text = "7"
                       f.DialogResult = DialogResult.OK
                   End Sub)
         ClickLink(form.Linkadd)
-        Assert.Equal(New String() {"4", "0.06"}, New String() {form.editnumOutTimeInterval.Text, form.editSorptionConstant.Text})
+        Assert.Equal(New String() {"4", "0.3"}, New String() {form.editnumOutTimeInterval.Text, form.editSorptionConstant.Text})
     End Sub
 
     <Fact()> Public Sub OutputTimesSkipTextAndRepeatsAndKeepTheirCount()
@@ -57,17 +63,20 @@ Public Class EditTests
         OpenListed("Pestan")
         Dim form As PESTANInput1 = main.pstForm
         Dim waste As DataTable = form.XMLSchemaPestanINIT.PESTAN_Waste
-        ' A click on the grid enters it at the row read from the file.
-        form.DataGrid1.Focus()
         AddWaste("10", "1.5")
         AddWaste("20", "3")
         AddWaste("10", "1.5")
         Assert.Equal(3, waste.Rows.Count)
         Assert.Equal(3, Model()("NumAppWaste"))
-        Dim chosen As Double = form.DataGrid1.Item(form.DataGrid1.CurrentRowIndex, 1)
+        ' A click on the second row chooses it; a second Delete before any save takes the first.
+        Dim cell As Drawing.Rectangle = form.DataGrid1.GetCellBounds(1, 0)
+        Raise(form.DataGrid1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0))
         ClickLink(form.LinkLabel1)
         Assert.Equal(2, Model()("NumAppWaste"))
-        Assert.Empty(waste.Select("WasteTime = " & chosen))
+        Assert.Empty(waste.Select("WasteTime = 10"))
+        ClickLink(form.LinkLabel1)
+        Assert.Equal(1, Model()("NumAppWaste"))
+        Assert.Equal({20.0}, waste.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r("WasteTime"))).ToArray())
     End Sub
 
     <Fact()> Public Sub TheEleventhApplicationIsRefusedAndDeleteWithNoneDoesNothing()

@@ -78,7 +78,7 @@ Public Class ProjectTests
         StartMain()
         OpenListed("Pestan")
         main.pstForm.XMLSchemaPestanINIT.PESTAN.Rows(0)("Title") = "Copied"
-        WhenFileDialog(Root & "Projects/SavedAs.pst")
+        WhenFileDialog(Root & "Projects/SavedAs")
         main.MenuItem7.PerformClick()
         Assert.Equal("SavedAs", main.projOrg.actName)
         Assert.Equal("Copied", main.pstForm.editTitle.Text)

@@ -1,7 +1,7 @@
 ' Stand-in for the SoftwareFX ChartFX chart control, a renderer that is not to be had here. It has
 ' only the members the graph form sets, and draws just what it is given: the DataSource table's
-' columns whose DataType is Value as lines against the column whose DataType is XValue (or the
-' row number), with the chart title, the axis titles and gridlines.
+' columns whose DataType is Value as lines against the column whose DataType is XValue or Label
+' (or the row number), with the chart title, the axis titles and gridlines.
 Namespace SoftwareFX.ChartFX
 
     Public Enum DataType
@@ -124,7 +124,7 @@ Namespace SoftwareFX.ChartFX
             Dim xColumn As Integer = -1
             Dim yColumns As New List(Of Integer)
             For c As Integer = 0 To table.Columns.Count - 1
-                If DataType(c) = ChartFX.DataType.XValue Then xColumn = c
+                If DataType(c) = ChartFX.DataType.XValue Or DataType(c) = ChartFX.DataType.Label Then xColumn = c
                 If DataType(c) = ChartFX.DataType.Value Then yColumns.Add(c)
             Next
             Dim n As Integer = table.Rows.Count
