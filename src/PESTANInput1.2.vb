@@ -22,8 +22,8 @@ Partial Public Class PESTANInput1
         ' form after the first one never see; a fresh context binds them all.
         Me.BindingContext = New BindingContext()
         AddHandler XMLSchemaPestanINIT.PESTAN.ColumnChanged, AddressOf showModelValue
-        ' Mono draws and answers only the part of a link's text that lies where it would stand
-        ' with its offset for the alignment taken twice; top-left text has no offset.
+        ' Mono adds the alignment's offset a second time to where a link label draws and answers its
+        ' text, so a centred label shows only part of it; top-left text has no offset.
         For Each link As LinkLabel In New LinkLabel() {Linkadd, LinkDelete, LinkLabel1, LinkLabel2, LinkPesToModel, LinkSoiltoModel}
             link.TextAlign = ContentAlignment.TopLeft
         Next
