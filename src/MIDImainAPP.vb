@@ -371,6 +371,9 @@ Public Class MIDImainAPP
                     FileListBox1.Pattern = Filter + ".inp;" + Filter + ".out;*.dat"
 
                     showActProject()
+                    ' Mono moves the focus of the tree on the removed tab page to the first control of
+                    ' the form, which may be in the earlier project's form, and that activates it.
+                    Vproj.Activate()
 
                     MenuItem26.Enabled = True
                 Catch e As Exception

@@ -407,6 +407,7 @@ Partial Public Class PESTANInput1
         If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             newval(0) = CDbl(f.TextBox1.Text)
             newval(1) = CDbl(f.TextBox2.Text)
+            XMLSchemaPestanINIT.PESTAN.Rows(0).Item("SorptionConstant") = editSorptionConstant.Text
             XMLSchemaPestanINIT.AcceptChanges()
 
             Dim wst As DataRow

@@ -63,11 +63,15 @@ Public Class EditTests
         OpenListed("Pestan")
         Dim form As PESTANInput1 = main.pstForm
         Dim waste As DataTable = form.XMLSchemaPestanINIT.PESTAN_Waste
+        form.editKOC.Text = "200"
         AddWaste("10", "1.5")
         AddWaste("20", "3")
         AddWaste("10", "1.5")
         Assert.Equal(3, waste.Rows.Count)
         Assert.Equal(3, Model()("NumAppWaste"))
+        ' The Kd calculated from the typed Koc (200 x 0.005) is kept and saved.
+        main.MenuItem6.PerformClick()
+        Assert.Equal(1.0, Model()("SorptionConstant"))
         ' A click on the second row chooses it; a second Delete before any save takes the first.
         Dim cell As Drawing.Rectangle = form.DataGrid1.GetCellBounds(1, 0)
         Raise(form.DataGrid1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0))

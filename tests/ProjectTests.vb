@@ -31,11 +31,14 @@ Public Class ProjectTests
 
     <Fact()> Public Sub NewProjectFolderMakesTheFolderAndItsProject()
         StartMain()
+        OpenListed("Pestan")
         WhenFileDialog(Root & "Projects/Folder1.pst")
         main.MenuItem15.PerformClick()
         Assert.True(File.Exists(Root & "Projects/Folder1/Folder1.pst"))
         Assert.Equal("Folder1", main.projOrg.actName)
         Assert.Equal({"Pestan", "Folder1"}, Listed())
+        ' The new project's form is the one in front, while the earlier one stays open.
+        Assert.Same(main.pstForm, main.ActiveMdiChild)
     End Sub
 
     <Fact()> Public Sub OpeningAProjectFileListsItOnce()
