@@ -238,6 +238,12 @@ Public Class MIDImainAPP
                 ' a new graph form from the current output.
                 Try
                     pestanOut.Show()
+                    ' Under Mono, WindowState does not resize a form that is not the active child
+                    ' while another is maximized, and a form shown again from hidden comes first
+                    ' among the children but stays under them on screen. Moving it to the back
+                    ' and activating it raises it and maximizes it.
+                    pestanOut.SendToBack()
+                    pestanOut.Activate()
                     pestanOut.WindowState = FormWindowState.Maximized
                 Catch ex As Exception
                     pestanOut = New PestanOutputGraph(projOrg, Me)
@@ -271,6 +277,8 @@ Public Class MIDImainAPP
                     ' pstForm may be Nothing or already closed. Errors are ignored, so nothing is
                     ' shown in that case.
                     pstForm.Show()
+                    ' Activated first for Mono, as the graph form above.
+                    pstForm.Activate()
                     pstForm.WindowState = FormWindowState.Maximized
                 Catch ex As Exception
                 End Try

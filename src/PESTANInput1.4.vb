@@ -470,6 +470,8 @@ Partial Public Class PESTANInput1
     Public Sub closeProj()
         Dim f As New Close
         ' bring form to front
+        ' Under Mono, a form behind a maximized one is maximized only when it is activated first.
+        Me.Activate()
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
         Me.Activate()

@@ -25,6 +25,18 @@ Public Class RunTests
         main.MenuItem19.PerformClick()
         Assert.Equal("0.05", File.ReadAllLines(ProjectFile("Pestan.inp"))(2))
         Assert.NotEqual(first(100), File.ReadAllLines(ProjectFile("Pestan_LEACHBTC.DAT"))(100))
+
+        ' Model Parameters and Close Project after a graph, and a graph after Model Parameters,
+        ' bring their form back over the whole window.
+        Dim client As MdiClient = main.Controls.OfType(Of MdiClient)().Single()
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(1).Nodes(1).Nodes(0)
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(0)
+        Assert.True(main.pstForm.Bounds.Contains(client.ClientRectangle))
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(1).Nodes(1).Nodes(0)
+        Assert.True(main.ActiveMdiChild.Bounds.Contains(client.ClientRectangle))
+        WhenShown(DialogResult.Cancel)
+        main.MenuItem17.PerformClick()
+        Assert.True(main.pstForm.Bounds.Contains(client.ClientRectangle))
     End Sub
 
     <Fact()> Public Sub TheInputFileWritesEachCountBeforeItsRows()
