@@ -5,13 +5,18 @@ Public Class ProjectTests
         Return main.mainTR.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
     End Function
 
-    <Fact()> Public Sub NewProjectStartsBlankOrAsACopy()
-        StartMain()
+    ''' <summary>Makes a blank project through Project > New Project.</summary>
+    Private Sub NewBlankProject(ByVal name As String)
         WhenShown(Sub(f As Form)
-                      CType(f, NewProject).TextBox1.Text = "Blank1"
+                      CType(f, NewProject).TextBox1.Text = name
                       f.DialogResult = DialogResult.OK
                   End Sub)
         main.MenuItem3.PerformClick()
+    End Sub
+
+    <Fact()> Public Sub NewProjectStartsBlankOrAsACopy()
+        StartMain()
+        NewBlankProject("Blank1")
         Assert.Equal("New PESTAN Project", main.pstForm.editTitle.Text)
         Assert.True(File.Exists(Root & "Projects/Blank1/Blank1.pst"))
         WhenShown(DialogResult.No)
@@ -112,12 +117,7 @@ Public Class ProjectTests
     <Fact()> Public Sub RemoveKeepsTheFilesAndDeleteRemovesThem()
         StartMain()
         For Each name As String In {"Other", "Third"}
-            Dim made As String = name
-            WhenShown(Sub(f As Form)
-                          CType(f, NewProject).TextBox1.Text = made
-                          f.DialogResult = DialogResult.OK
-                      End Sub)
-            main.MenuItem3.PerformClick()
+            NewBlankProject(name)
             WhenShown(DialogResult.No)
             main.MenuItem17.PerformClick()
         Next
@@ -139,11 +139,7 @@ Public Class ProjectTests
 
     <Fact()> Public Sub ExitSavesTheProjectList()
         StartMain()
-        WhenShown(Sub(f As Form)
-                      CType(f, NewProject).TextBox1.Text = "Kept"
-                      f.DialogResult = DialogResult.OK
-                  End Sub)
-        main.MenuItem3.PerformClick()
+        NewBlankProject("Kept")
         WhenShown(DialogResult.No)
         main.MenuItem18.PerformClick()
         main.Dispose()
