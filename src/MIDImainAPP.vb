@@ -480,12 +480,13 @@ Public Class MIDImainAPP
             ' FileMode.Open does not shorten an existing file, so the stream is cut at the end of
             ' the new XML. Without this, a shorter project list would leave the tail of the old
             ' one behind and the file would no longer parse. FileMode.Open also needs the file to
-            ' exist already; if it is missing, the error is swallowed and the project list is not
+            ' exist already; if it is missing, the error is shown and the project list is not
             ' saved.
             fs.SetLength(fs.Position)
             fs.Close()
         Catch exp As Exception
             If Not fs Is Nothing Then fs.Close()
+            MsgBox(exp.Message, 0, "Error")
         End Try
     End Sub
 #End Region
@@ -735,7 +736,13 @@ Public Class MIDImainAPP
                     ' This moves the working directory out of the project folder first, because
                     ' Windows will not delete a folder that is a process's current directory.
                     System.IO.Directory.SetCurrentDirectory(Application.StartupPath)
-                    System.IO.Directory.Delete(projPath, True)
+                    ' Only the files the program writes for the project are deleted, so a project
+                    ' opened from a folder shared with other files leaves them there. The folder
+                    ' itself goes once nothing else is left in it.
+                    For Each projFile As String In New String() {PrjName & ".pst", PrjName & ".inp", PrjName & ".out", PrjName & "_LEACHBTC.DAT", PrjName & "_LEACHFLX.DAT", PrjName & "_SOILCON.DAT", "GraphOutVariable.var"}
+                        System.IO.File.Delete(projPath & "\" & projFile)
+                    Next
+                    If System.IO.Directory.GetFileSystemEntries(projPath).Length = 0 Then System.IO.Directory.Delete(projPath)
                 Catch exp As Exception
                     MsgBox(exp.Message, 0, "Error")
                 End Try

@@ -56,6 +56,7 @@ Partial Public Class PESTANInput1
             File.Copy(projOrg.actRetrieveFlderPath + projOrg.actRetrieveName + ".inp", Application.StartupPath + "\ModelOUT\XXXXXX.inp")
         Catch ex As Exception
             MsgBox("Input File Parameter Error")
+            Exit Sub
         End Try
         pestanSTART() ' run model
         copyOutToProj() ' recopy OUT output file
@@ -78,8 +79,9 @@ Partial Public Class PESTANInput1
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            w.Close()
-            fs.Close()
+            ' w and fs stay Nothing when the file could not be deleted or created.
+            If Not w Is Nothing Then w.Close()
+            If Not fs Is Nothing Then fs.Close()
         End Try
     End Sub
     ''' <summary>
@@ -167,7 +169,7 @@ Partial Public Class PESTANInput1
     Public Sub readXMLdata(ByVal filename As String, ByVal d As DataSet)
         Dim fs As Stream
         Try
-            fs = New FileStream(filename, FileMode.Open)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             d.Clear()
             d.ReadXml(fs)
             fs.Close()

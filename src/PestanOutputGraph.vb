@@ -59,7 +59,7 @@ Public Class PestanOutputGraph
             filename = projOrg.actName & "_LEACHBTC.DAT"
             filename = projOrg.actFlderPath + "\" + filename
 
-            fs = New FileStream(filename, FileMode.Open, FileAccess.ReadWrite)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             r1 = New StreamReader(fs)
             sLine = r1.ReadLine
             ' In VB a string compared with Nothing is treated as empty, so reading stops at end of
@@ -80,7 +80,7 @@ Public Class PestanOutputGraph
             fs.Close()
             filename = projOrg.actName & "_LEACHFLX.DAT"
             filename = projOrg.actFlderPath + "\" + filename
-            fs = New FileStream(filename, FileMode.Open, FileAccess.ReadWrite)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             r1 = New StreamReader(fs)
             Dim dr1(3) As Object
             sLine = r1.ReadLine
@@ -98,7 +98,7 @@ Public Class PestanOutputGraph
             fs.Close()
             filename = projOrg.actName & "_SOILCON.DAT"
             filename = projOrg.actFlderPath + "\" + filename
-            fs = New FileStream(filename, FileMode.Open, FileAccess.ReadWrite)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             r1 = New StreamReader(fs)
             sLine = r1.ReadLine
             While Not sLine = Nothing
@@ -175,8 +175,9 @@ Public Class PestanOutputGraph
             LbSOILIMP.Visible = True
             ClbGWIMP.Visible = False
 
-        Catch
-
+        Catch ex As Exception
+            ' A missing, unreadable or empty options file is reported, as a short line is above.
+            MsgBox(ex.Message)
         End Try
         If Not r1 Is Nothing Then r1.Close()
         If Not fs Is Nothing Then fs.Close()

@@ -126,15 +126,20 @@ Public Class ProjectTests
         main.MenuItem20.PerformClick()
         Assert.Equal({"Other", "Third"}, Listed())
         Assert.True(File.Exists(Root & "Projects/Pestan/Pestan.pst"))
-        ' The selection then moves on to Third. The second answer closes the error box, should
-        ' the list and its folders disagree.
+        ' Other files in a project's folder stay, and so does the folder.
+        File.WriteAllText(Root & "Projects/Third/Notes.txt", "kept")
+        SelectListed("Third")
+        WhenShown(DialogResult.Yes)
+        main.MenuItem16.PerformClick()
+        Assert.Equal({"Notes.txt"}, Directory.GetFiles(Root & "Projects/Third").Select(AddressOf Path.GetFileName))
+        ' The second answer closes the error box, should the list and its folders disagree.
         SelectListed("Other")
         WhenShown(DialogResult.Yes)
         WhenShown(DialogResult.OK)
         main.MenuItem16.PerformClick()
-        Assert.Equal({"Third"}, Listed())
+        Assert.Empty(Listed())
         Assert.False(Directory.Exists(Root & "Projects/Other"))
-        Assert.Equal({"Remove Project", "Project Delete"}, Shown.Skip(4).ToArray())
+        Assert.Equal({"Remove Project", "Project Delete", "Project Delete"}, Shown.Skip(4).ToArray())
     End Sub
 
     <Fact()> Public Sub ExitSavesTheProjectList()
