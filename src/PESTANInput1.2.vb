@@ -1,5 +1,5 @@
 Imports VB = Microsoft.VisualBasic
-Imports TAMIO
+Imports System.IO
 Imports System.Globalization.CultureInfo
 
 Partial Public Class PESTANInput1
