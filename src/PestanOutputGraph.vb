@@ -33,7 +33,7 @@ Public Class PestanOutputGraph
     ''' Order matters: setOptions reads BC_Location and SC_Time before thRoutine builds the chart
     ''' titles from them.
     ''' </summary>
-    Private Sub VleachOutputGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PestanOutputGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         setOptions()
         thRoutine()
         setCharts(Chart1)
