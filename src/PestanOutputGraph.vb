@@ -72,7 +72,7 @@ Public Class PestanOutputGraph
                 ' A time that is not a whole number throws, and loading of all three files stops
                 ' there.
                 dr(0) = CType(s(0), Integer)
-                dr(1) = s((s.Length - 1))
+                dr(1) = s(s.Length - 1)
                 XmlSchemaPestanOutput11.Tables(0).Rows.Add(dr)
                 sLine = r1.ReadLine
             End While
@@ -104,8 +104,8 @@ Public Class PestanOutputGraph
             While Not sLine = Nothing
                 s = Trim(sLine).Split(Chr(32))
                 ' Both soil profile columns are kept as text.
-                dr(0) = CType(s(0), String)
-                dr(1) = CType(s(s.Length - 1), String)
+                dr(0) = s(0)
+                dr(1) = s(s.Length - 1)
                 XmlSchemaPestanOutput11.Tables(2).Rows.Add(dr)
                 sLine = r1.ReadLine
             End While
@@ -188,17 +188,17 @@ Public Class PestanOutputGraph
             ' The titles use BC_Location and SC_Time, so setOptions must run first.
             setChartAxis()
             LoadOuput()
-            Chart1.DataType(0) = CType(1, SoftwareFX.ChartFX.DataType)
-            Chart1.DataType(1) = CType(2, SoftwareFX.ChartFX.DataType)
+            Chart1.DataType(0) = DataType.XValue
+            Chart1.DataType(1) = DataType.Value
             Chart1.DataSource = XmlSchemaPestanOutput11.Tables(0)
-            Chart2.DataType(0) = CType(1, SoftwareFX.ChartFX.DataType)
-            Chart2.DataType(1) = CType(2, SoftwareFX.ChartFX.DataType)
-            Chart2.DataType(2) = CType(2, SoftwareFX.ChartFX.DataType)
-            Chart2.DataType(3) = CType(2, SoftwareFX.ChartFX.DataType)
+            Chart2.DataType(0) = DataType.XValue
+            Chart2.DataType(1) = DataType.Value
+            Chart2.DataType(2) = DataType.Value
+            Chart2.DataType(3) = DataType.Value
             Chart2.DataSource = XmlSchemaPestanOutput11.Tables(1)
-            Chart3.DataType(1) = CType(2, SoftwareFX.ChartFX.DataType)
-            Chart3.DataType(0) = CType(1, SoftwareFX.ChartFX.DataType)
-            Chart3.DataType(0) = CType(3, SoftwareFX.ChartFX.DataType)
+            Chart3.DataType(1) = DataType.Value
+            Chart3.DataType(0) = DataType.XValue
+            Chart3.DataType(0) = DataType.Label
             Chart3.DataSource = XmlSchemaPestanOutput11.Tables(2)
 
         Catch
