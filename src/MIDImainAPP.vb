@@ -687,9 +687,7 @@ Public Class MIDImainAPP
 
 #Region "Help Menu Selections"  '(Help, Manual)
     Private Sub MenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
-        Dim pr As New Process
         Try
-            pr.EnableRaisingEvents = False
             Process.Start(Application.StartupPath + "\UserManuals\Pestan.pdf")
         Catch ex As Exception
             MsgBox("Couldn't Start Adobe Reader", 0, "Error")
@@ -834,8 +832,6 @@ Public Class MIDImainAPP
             path = path.Substring(0, path.LastIndexOf("\") + 1)
             path = path & FileListBox1.SelectedItem
 
-            Dim pr As New Process
-            pr.EnableRaisingEvents = False
             Process.Start(Application.StartupPath + "\SystemFiles\GUI_EXCEL.EXE", """" & path & """")
         Catch
             MsgBox("Error: Unable to create Excel Application", 0, "Error")
@@ -894,9 +890,7 @@ Public Class MIDImainAPP
 
 #Region "MenuItem28_Click,MenuItem10_Click,MenuItem4_Click"
     Private Sub MenuItem28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem28.Click
-        Dim pr As New Process
         Try
-            pr.EnableRaisingEvents = False
             Process.Start(Application.StartupPath + "\UserManuals\WinInterface_Manual.pdf")
         Catch ex As Exception
             MsgBox("Couldn't Start Adobe Reader", 0, "Error")
@@ -910,9 +904,7 @@ Public Class MIDImainAPP
 
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
-        Dim pr As New Process
         Try
-            pr.EnableRaisingEvents = False
             Process.Start(Application.StartupPath + "\PESTAN HELP.chm")
         Catch ex As Exception
             MsgBox("Couldn't Start Help File", 0, "Error")

@@ -111,9 +111,6 @@ Partial Public Class PESTANInput1
         ' The model is started without a working directory of its own, so it inherits this one and
         ' runs in ModelOUT.
         ChDir(Application.StartupPath + "\ModelOUT")
-        Dim p As New Process
-
-        p.EnableRaisingEvents = True
         ' WaitForExit blocks the form until the model ends, so the output copy that follows sees
         ' finished files.
         Process.Start(Application.StartupPath + "\SystemFiles\PESTAN_Model.exe").WaitForExit()
@@ -222,10 +219,8 @@ Partial Public Class PESTANInput1
 
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
-        Dim checkval As Boolean
-        checkval = True
         Try
-            If RadioButton1.Checked = checkval Then
+            If RadioButton1.Checked Then
                 XMLSchemaPestanINIT.Tables(0).Rows(0).Item("BT_Curve_Opt") = "Y"
             Else
                 XMLSchemaPestanINIT.Tables(0).Rows(0).Item("BT_Curve_Opt") = "N"
@@ -235,10 +230,8 @@ Partial Public Class PESTANInput1
     End Sub
 
     Private Sub RadioButton4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
-        Dim checkval As Boolean
-        checkval = True
         Try
-            If RadioButton4.Checked = checkval Then
+            If RadioButton4.Checked Then
                 XMLSchemaPestanINIT.Tables(0).Rows(0).Item("SD_Profile_Opt") = "Y"
             Else
                 XMLSchemaPestanINIT.Tables(0).Rows(0).Item("SD_Profile_Opt") = "N"
@@ -295,10 +288,8 @@ Partial Public Class PESTANInput1
         End If
     End Sub
     Private Sub editKOC_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles editKOC.TextChanged
-        Dim checkval As Boolean
-        checkval = True
         Try
-            If RadioButton5.Checked = checkval Then
+            If RadioButton5.Checked Then
                 ' The sorption constant is FOC times KOC, for example 0.02 * 100 = 2. Unparsable
                 ' text leaves the previous value.
                 editSorptionConstant.Text = (CDbl(editFOC.Text)) * (CDbl(editKOC.Text))
@@ -309,10 +300,8 @@ Partial Public Class PESTANInput1
     End Sub
 
     Private Sub editFOC_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles editFOC.TextChanged
-        Dim checkval As Boolean
-        checkval = True
         Try
-            If RadioButton5.Checked = checkval Then
+            If RadioButton5.Checked Then
                 editSorptionConstant.Text = (CDbl(editFOC.Text)) * (CDbl(editKOC.Text))
             End If
         Catch ex As Exception
@@ -326,9 +315,7 @@ Partial Public Class PESTANInput1
     End Sub
 
     Private Sub RadioButton5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
-        Dim checkval As Boolean
-        checkval = True
-        If RadioButton5.Checked = checkval Then
+        If RadioButton5.Checked Then
             Try
                 ' AutoCalc is stored as the string "True" or "False".
                 XMLSchemaPestanINIT.PESTAN.Rows(0).Item("AutoCalc") = "True"
@@ -347,10 +334,8 @@ Partial Public Class PESTANInput1
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-        Dim checkval As Boolean
-        checkval = True
         ' Typing a value while automatic mode is off keeps the manual option selected.
-        If RadioButton5.Checked <> checkval Then
+        If Not RadioButton5.Checked Then
             RadioButton6.Checked = True
         End If
     End Sub
