@@ -87,7 +87,7 @@ Public Class PestanOutputGraph
             While Not sLine = Nothing
                 ' The flux file is fixed width with four 15-character columns at offsets 0, 15, 30
                 ' and 45, so each line needs at least 60 characters.
-                dr1(0) = CType((sLine.Substring(0, 15)), Integer)
+                dr1(0) = CType(sLine.Substring(0, 15), Integer)
                 dr1(1) = sLine.Substring(15, 15)
                 dr1(2) = sLine.Substring(30, 15)
                 dr1(3) = sLine.Substring(45, 15)

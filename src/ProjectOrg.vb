@@ -28,7 +28,7 @@ Public Class ProjectOrg
             ds1.Tables(0).Rows(0).Delete()
             ds1.AcceptChanges()
             'Default PESTAN project installation:
-            addProject((Application.StartupPath & "\Projects\Pestan\"), "Pestan", "PESTAN")
+            addProject(Application.StartupPath & "\Projects\Pestan\", "Pestan", "PESTAN")
         End If
         loadTree()
 
